@@ -266,7 +266,7 @@ Public Class frmMain
 
     Private Sub timStatus_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles timStatus.Tick
         lblNIADisconnected.Visible = Not (nia.Active)
-        lblNIASampleRate.Text = "Sample Rate: " & FormatNumber(SampleRateAvg, 1) & "Hz   Freq. Resolution: " & FormatNumber(SampleRateAvg / 2 / Samples.Count, 1) & "Hz"
+        lblNIASampleRate.Text = "Sample Rate: " & FormatNumber(SampleRateAvg, 1) & "Hz   Freq. Resolution: " & FormatNumber(SampleRateAvg / Samples.Count, 1) & "Hz"
     End Sub
 
     ''' <summary>
@@ -281,9 +281,9 @@ Public Class frmMain
 
     Private Function PowerFromWave(ByRef WaveSamples() As Long, ByVal Freq As Double, ByVal SampleRate As Double) As Long
 
-        ' Worked example: Freq 10, SampleRate 256 and 511 samples give 10 * (128 / 511) = 2.505.
-        ' Integer conversion rounds that to bin 3.
-        Dim TargetBin As Integer = Freq * ((SampleRate / 2) / (WaveSamples.Length))
+        ' Bin k is k * SampleRate / N Hz. Worked example: Freq 10, SampleRate 390.625 and 511
+        ' samples give 10 * 511 / 390.625 = 13.08. Integer conversion rounds that to bin 13.
+        Dim TargetBin As Integer = Freq * WaveSamples.Length / SampleRate
 
         ' This is the Goertzel recurrence for the single bin TargetBin. Dim leaves all three
         ' states at zero, so every call starts from a clean filter.

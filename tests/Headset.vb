@@ -42,6 +42,19 @@ Friend Module Headset
         Loop
     End Sub
 
+    ''' <summary>
+    ''' Shows a frmMain, after Setup has set its controls, on a headset that sends Samples from sequence
+    ''' number 10, and runs it to the end of the reports.
+    ''' </summary>
+    Public Function Played(ByVal Samples As Integer(), ByVal Setup As Action(Of frmMain)) As frmMain
+        PlugIn(Samples, 10)
+        Dim f As New frmMain
+        Setup(f)
+        f.Show()
+        PumpUntil(Function() f.lblNIADisconnected.Visible)
+        Return f
+    End Function
+
     Public Function Sine(ByVal Count As Integer, ByVal Freq As Double, ByVal Amplitude As Double) As Integer()
         Dim Samples(Count - 1) As Integer
         For i As Integer = 0 To Count - 1

@@ -29,7 +29,7 @@ Public Class frmMainTests
             Assert.False(f.lblNIADisconnected.Visible)
             PumpUntil(Function() f.lblNIADisconnected.Visible)
             Assert.Equal(CInt((-1234567 + 8388480) / 256), f.prgRaw.Value)
-            Assert.StartsWith("Sample Rate: 390.6Hz", f.lblNIASampleRate.Text)
+            Assert.Equal("Sample Rate: 390.6Hz   Freq. Resolution: 0.8Hz", f.lblNIASampleRate.Text)
         End Using
     End Sub
 
