@@ -393,7 +393,46 @@ Public Class frmMain
     End Sub
 
     Private Sub OpenConfig(ByVal sFile As String)
-        MsgBox("The opening of configuration files has not yet been implemented!  Sorry.")
+        Dim XMLConfig As New XmlDocument
+        XMLConfig.Load(sFile)
+        Dim Root As XmlElement = XMLConfig.DocumentElement
+
+        nudFreqAlpha1.Value = Root("Alpha1Freq").InnerText
+        nudMultAlpha1.Value = Root("Alpha1Mult").InnerText
+        cboDMXChAlpha1MSB.SelectedIndex = Root("Alpha1MSB").InnerText
+        cboDMXChAlpha1LSB.SelectedIndex = Root("Alpha1LSB").InnerText
+        chkAlpha1Enabled.Checked = Root("Alpha1Enabled").InnerText
+
+        nudFreqAlpha2.Value = Root("Alpha2Freq").InnerText
+        nudMultAlpha2.Value = Root("Alpha2Mult").InnerText
+        cboDMXChAlpha2MSB.SelectedIndex = Root("Alpha2MSB").InnerText
+        cboDMXChAlpha2LSB.SelectedIndex = Root("Alpha2LSB").InnerText
+        chkAlpha2Enabled.Checked = Root("Alpha2Enabled").InnerText
+
+        nudFreqAlpha3.Value = Root("Alpha3Freq").InnerText
+        nudMultAlpha3.Value = Root("Alpha3Mult").InnerText
+        cboDMXChAlpha3MSB.SelectedIndex = Root("Alpha3MSB").InnerText
+        cboDMXChAlpha3LSB.SelectedIndex = Root("Alpha3LSB").InnerText
+        chkAlpha3Enabled.Checked = Root("Alpha3Enabled").InnerText
+
+        nudFreqBeta1.Value = Root("Beta1Freq").InnerText
+        nudMultBeta1.Value = Root("Beta1Mult").InnerText
+        cboDMXChBeta1MSB.SelectedIndex = Root("Beta1MSB").InnerText
+        cboDMXChBeta1LSB.SelectedIndex = Root("Beta1LSB").InnerText
+        chkBeta1Enabled.Checked = Root("Beta1Enabled").InnerText
+
+        nudFreqBeta2.Value = Root("Beta2Freq").InnerText
+        nudMultBeta2.Value = Root("Beta2Mult").InnerText
+        cboDMXChBeta2MSB.SelectedIndex = Root("Beta2MSB").InnerText
+        cboDMXChBeta2LSB.SelectedIndex = Root("Beta2LSB").InnerText
+        chkBeta2Enabled.Checked = Root("Beta2Enabled").InnerText
+
+        nudFreqBeta3.Value = Root("Beta3Freq").InnerText
+        nudMultBeta3.Value = Root("Beta3Mult").InnerText
+        cboDMXChBeta3MSB.SelectedIndex = Root("Beta3MSB").InnerText
+        cboDMXChBeta3LSB.SelectedIndex = Root("Beta3LSB").InnerText
+        chkBeta3Enabled.Checked = Root("Beta3Enabled").InnerText
+
     End Sub
 
     Private Sub mnuFile_SaveConfigurationAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_SaveConfigurationAs.Click
@@ -405,8 +444,9 @@ Public Class frmMain
     Private Sub mnuFile_OpenConfiguration_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFile_OpenConfiguration.Click
         ' Clears the designer's default name so the dialog opens with an empty file box.
         dlgOpenConfig.FileName = ""
-        dlgOpenConfig.ShowDialog()
-        OpenConfig(dlgOpenConfig.FileName)
+        If dlgOpenConfig.ShowDialog() = DialogResult.OK Then
+            OpenConfig(dlgOpenConfig.FileName)
+        End If
     End Sub
 
     ''' <summary>
