@@ -141,7 +141,8 @@ Public Class frmMain
 
         prgRaw.Value = RawVal
 
-        If chkRawEnabled.Checked And DMX.IsOpen AndAlso cboDMXChRawMSB.SelectedIndex > 0 Then DMXValues(cboDMXChRawMSB.SelectedIndex) = (RawVal And 255)
+        If chkRawEnabled.Checked And DMX.IsOpen AndAlso cboDMXChRawMSB.SelectedIndex > 0 Then DMXValues(cboDMXChRawMSB.SelectedIndex) = ((RawVal And 65280) / 256)
+        If chkRawEnabled.Checked And DMX.IsOpen AndAlso cboDMXChRawLSB.SelectedIndex > 0 Then DMXValues(cboDMXChRawLSB.SelectedIndex) = (RawVal And 255)
 
         If chkEnableGraph.Checked Then UpdateGraph(Sample)
 
