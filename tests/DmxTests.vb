@@ -45,9 +45,10 @@ Public Class DmxTests
                     f.cboDMXChBeta2LSB.SelectedIndex = 9
                     PumpUntil(Function() f.lblNIADisconnected.Visible)
 
-                    ' A frame sent wholly after the last report.
+                    ' A frame sent after the last report: ten more frames leave the reader half a second
+                    ' to take any that were on their way.
                     Dim Seen As Integer = Frames.Count
-                    PumpUntil(Function() Frames.Count > Seen + 1)
+                    PumpUntil(Function() Frames.Count > Seen + 10)
                     Dim Frame As Byte() = Frames.Last()
 
                     Dim Expected(512) As Byte
