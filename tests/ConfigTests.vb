@@ -31,18 +31,10 @@ Public Class ConfigTests
     ''' Nothing.
     ''' </summary>
     Private Shared Sub OpenThrough(ByVal f As frmMain, ByVal FileName As String)
-        Using t As New Windows.Forms.Timer
-            t.Interval = 10
-            AddHandler t.Tick, Sub()
-                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x IsNot f)
-                                   If dialog Is Nothing Then Return
-                                   t.Stop()
-                                   If FileName IsNot Nothing Then dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Focused).Text = FileName
-                                   dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = If(FileName Is Nothing, "Cancel", "Open")).PerformClick()
-                               End Sub
-            t.Start()
-            f.mnuFile_OpenConfiguration.PerformClick()
-        End Using
+        InDialog(f, f.mnuFile_OpenConfiguration, Sub(dialog)
+                                                     If FileName IsNot Nothing Then dialog.Controls.OfType(Of ComboBox)().First(Function(c) c.Focused).Text = FileName
+                                                     dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = If(FileName Is Nothing, "Cancel", "Open")).PerformClick()
+                                                 End Sub)
     End Sub
 
     <Fact>

@@ -43,6 +43,23 @@ Friend Module Headset
     End Sub
 
     ''' <summary>
+    ''' Clicks Item, which opens a dialog over f, and hands that dialog to Act once it shows.
+    ''' </summary>
+    Public Sub InDialog(ByVal f As frmMain, ByVal Item As ToolStripMenuItem, ByVal Act As Action(Of Form))
+        Using t As New Windows.Forms.Timer
+            t.Interval = 10
+            AddHandler t.Tick, Sub()
+                                   Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x IsNot f)
+                                   If dialog Is Nothing Then Return
+                                   t.Stop()
+                                   Act(dialog)
+                               End Sub
+            t.Start()
+            Item.PerformClick()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Shows a frmMain, after Setup has set its controls, on a headset that sends Samples from sequence
     ''' number 10, and runs it to the end of the reports.
     ''' </summary>

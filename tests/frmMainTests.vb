@@ -37,17 +37,12 @@ Public Class frmMainTests
     Public Sub About()
         Unplug()
         Dim Shown As String = Nothing
-        Using f As New frmMain, t As New Windows.Forms.Timer
+        Using f As New frmMain
             f.Show()
-            t.Interval = 10
-            AddHandler t.Tick, Sub()
-                                   Dim box As frmAbout = Application.OpenForms.OfType(Of frmAbout)().FirstOrDefault()
-                                   If box Is Nothing Then Return
-                                   Shown = box.lblVersion.Text
-                                   box.btnOK.PerformClick()
-                               End Sub
-            t.Start()
-            f.mnuHelp_About.PerformClick()
+            InDialog(f, f.mnuHelp_About, Sub(box)
+                                             Shown = DirectCast(box, frmAbout).lblVersion.Text
+                                             DirectCast(box, frmAbout).btnOK.PerformClick()
+                                         End Sub)
         End Using
         Assert.Equal("Version " & GetType(frmMain).Assembly.GetName().Version.ToString(), Shown)
     End Sub
