@@ -313,7 +313,9 @@ Public Class frmMain
 
         Try
 
-            g.DrawLine(New Pen(picRaw.BackColor), graphX, 0, graphX, picRaw.Height)
+            Using BlankPen As New Pen(picRaw.BackColor)
+                g.DrawLine(BlankPen, graphX, 0, graphX, picRaw.Height)
+            End Using
             g.DrawLine(Pens.Gainsboro, graphX, graphY, graphX + 1, CSng((-value * (picRaw.Height / 2 / 8388480)) + picRaw.Height / 2))
 
             graphX += 1
